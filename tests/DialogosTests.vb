@@ -10,7 +10,7 @@ Public Class DialogosTests
         Return CType(form.Controls.Find(nombre, True)(0), T)
     End Function
 
-    Private Shared Sub AlMostrarse(ByVal form As Form, ByVal accion As Action)
+    Friend Shared Sub AlMostrarse(ByVal form As Form, ByVal accion As Action)
         AddHandler form.Shown, Sub() form.BeginInvoke(accion)
     End Sub
 

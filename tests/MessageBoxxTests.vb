@@ -22,13 +22,13 @@ Public Class MessageBoxxTests
                                            caja.Close()
                                        End If
                                    End Sub
-            AddHandler dueno.Shown, Sub() dueno.BeginInvoke(Sub()
-                                                                reloj.Start()
-                                                                Using New MessageBoxx(dueno)
-                                                                    MessageBox.Show("Mensaje", "Centrado")
-                                                                End Using
-                                                                dueno.Close()
-                                                            End Sub)
+            DialogosTests.AlMostrarse(dueno, Sub()
+                                                 reloj.Start()
+                                                 Using New MessageBoxx(dueno)
+                                                     MessageBox.Show("Mensaje", "Centrado")
+                                                 End Using
+                                                 dueno.Close()
+                                             End Sub)
             Application.Run(dueno)
             Assert.Equal(esperado, posicion)
         End Using
