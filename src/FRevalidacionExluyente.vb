@@ -22,8 +22,8 @@ Public Class FRevalidacionExluyente
         Dim DtMaterias As New DataTable
         DtMaterias.Columns.Add("clave", GetType(Short))
         DtMaterias.Columns.Add("Nombre", GetType(String))
-        For Each tMaterias As Compartida.ForAll.MAT_REV_USADAA In LMateriasRevalidadas
-            Dim cve As Short = tMaterias.Clave
+        For Each tMateria As Compartida.ForAll.MAT_REV_USADAA In LMateriasRevalidadas
+            Dim cve As Short = tMateria.Clave
             Dim nombre As String = Compartidas.Busca_Nombre_Materia2(cve, LMaterias).Trim
             DtMaterias.Rows.Add(New Object() {cve, nombre})
         Next
