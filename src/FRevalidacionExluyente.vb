@@ -41,7 +41,7 @@ Public Class FRevalidacionExluyente
         End Try
 
     End Sub
-    Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         Dim Materia As  _
             Compartida.ForAll.MAT_REV_USADAA = LMateriasRevalidadas.OfType(Of Compartida.ForAll.MAT_REV_USADAA).FirstOrDefault(Function(m As Compartida.ForAll.MAT_REV_USADAA) m.Clave = cbxMaterias.SelectedValue)
         ' Keeps only the chosen subject. Every entry sharing that Clave stays in the list.
